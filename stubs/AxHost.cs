@@ -30,6 +30,7 @@ namespace System.Windows.Forms
         protected AxHost(string clsid)
         {
             this.clsid = new Guid(clsid);
+            CreateOcx();
         }
 
         [AttributeUsage(AttributeTargets.Class)]
@@ -63,15 +64,18 @@ namespace System.Windows.Forms
         public void ShowAboutBox() { if (aboutBoxDelegate != null) aboutBoxDelegate(); }
 
         public void BeginInit() { }
+        public void EndInit() { }
 
-        /// <summary>Creates the control once, as a site does when the form finishes loading.</summary>
-        public void EndInit()
+        /// <summary>
+        /// Creates the class registered under the class id right away, so the designer's code can
+        /// use the control at once; with no such class the control stays uncreated.
+        /// </summary>
+        private void CreateOcx()
         {
-            if (instance != null) return;
             Type type = AppDomain.CurrentDomain.GetAssemblies().SelectMany(TypesOf)
                 .FirstOrDefault(t => t.IsClass && !t.IsAbstract && t.GUID == clsid
                     && Attribute.IsDefined(t, typeof(System.Runtime.InteropServices.GuidAttribute)));
-            if (type == null) throw new InvalidOperationException("Class not registered: " + clsid);
+            if (type == null) return;
             instance = Activator.CreateInstance(type);
             IOleObject ole = instance as IOleObject;
             if (ole != null) ole.SetClientSite(this);

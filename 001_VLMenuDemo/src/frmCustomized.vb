@@ -89,6 +89,44 @@ Partial Friend Class frmCustomized
         If frmDemoMDI.DefInstance.VLMenuPlus1.UseCustomColors Then frmCustomized_Load(Me, New System.EventArgs())
 	End Sub
 
+	''' <summary>
+	''' Shows the control's current settings: the options, check boxes and the eight colour boxes.
+	''' Writing a colour box's text raises its TextChanged, which hands the same colour back.
+	''' </summary>
+	Private Sub frmCustomized_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs)
+		Dim i As Short
+		Me.Left = 0
+		Me.Top = 0
+		ReDim m_CustomColors(63)
+		For i = LBound(m_CustomColors) To UBound(m_CustomColors)
+			m_CustomColors(i) = 255
+		Next
+		With frmDemoMDI.DefInstance.VLMenuPlus1
+			chkUseCustomColors.CheckState = IIf(.UseCustomColors, 1, 0)
+			chkHighlightOverBitmap.CheckState = IIf(.HighlightOverBitmap = vlMenu.vlTristateOptions.tsDefault, 1, 0)
+			chkAutoShowHelp.CheckState = IIf(.AutoShowHelp, 1, 0)
+			optHtStyle(.HighlightStyle).Checked = True
+			Option2(.HighlightAppearance).Checked = True
+			Option4(.MenuBorder).Checked = True
+			Select Case .MenuIconSet
+				Case vlMenu.vlMenuIconSet.vismoMenu16
+					Option3(1).Checked = True
+				Case vlMenu.vlMenuIconSet.vismoMenu20
+					Option3(2).Checked = True
+				Case vlMenu.vlMenuIconSet.vismoMenu24
+					Option3(3).Checked = True
+				Case vlMenu.vlMenuIconSet.Icon32bit
+					Option3(4).Checked = True
+				Case vlMenu.vlMenuIconSet.vlNone
+					Option3(0).Checked = True
+			End Select
+			Dim colors() As System.Drawing.Color = {.MenuBarBackground, .MenuBackground, .BitmapBackground, .TextColor, .DisabledTextColor, .MenuHighlight, .HighlightedTextColor, .MenuHighlightBorder}
+			For i = 0 To 7
+				txtColors(i).Text = "&H" & Hex(System.Drawing.ColorTranslator.ToOle(colors(i)))
+			Next
+		End With
+	End Sub
+
 	Private Sub frmCustomized_MouseDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
 	End Sub
 

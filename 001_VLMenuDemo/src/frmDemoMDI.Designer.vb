@@ -785,7 +785,7 @@ Partial Friend Class frmDemoMDI
 		'
 		'frmLanguage
 		'
-		Me.frmLanguage.Controls.AddRange(New System.Windows.Forms.Control() {Me.optRussian, Me.optItalian, Me._lblAction_3, Me.optGerman, Me.optFrench, Me.optEnglish, Me.optSpanish})
+		Me.frmLanguage.Controls.AddRange(New System.Windows.Forms.Control() {Me.optRussian, Me.optItalian, Me.optGerman, Me.optFrench, Me.optEnglish, Me.optSpanish})
 		Me.frmLanguage.Enabled = False
 		Me.frmLanguage.Location = New System.Drawing.Point(0, 231)
 		Me.frmLanguage.Name = "frmLanguage"
@@ -1015,6 +1015,7 @@ Partial Friend Class frmDemoMDI
 		Me.Font = New System.Drawing.Font("Verdana", 8.0!, System.Drawing.FontStyle.Regular)
 		Me.IsMdiContainer = True
 		Me.MaximizeBox = False
+		Me.Menu = Me.MainMenu1
 		Me.MinimizeBox = False
 		Me.Name = "frmDemoMDI"
 		Me.Text = "VLMenuPlus Ver. 5.0 Menu Enhancer Demo Application"

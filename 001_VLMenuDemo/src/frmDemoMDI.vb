@@ -66,10 +66,10 @@ Partial Friend Class frmDemoMDI
 	''' <summary>
 	''' Same shell launch as the logo click, with query parameters appended to the address.
 	''' </summary>
-	Private Sub lblPurchase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub lblPurchase_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblPurchase.Click
 		System.Diagnostics.Process.Start("http://www.fenveza.example?action=purchase&product=VLMenu")
 	End Sub
-	Private Sub lblSite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub lblSite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblSite.Click
 		System.Diagnostics.Process.Start("http://www.fenveza.example")
 	End Sub
 	''' <summary>
@@ -783,13 +783,13 @@ Partial Friend Class frmDemoMDI
 	''' <summary>
 	''' Shows the control's help text for the highlighted item in the left status panel, index 0.
 	''' </summary>
-	Private Sub VLMenuPlus1_ShowMenuHelp(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_ShowMenuHelpEvent)
+	Private Sub VLMenuPlus1_ShowMenuHelp(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_ShowMenuHelpEvent) Handles VLMenuPlus1.ShowMenuHelp
 		m_statusbar.Panels.Item(0).Text = eventArgs.sHelpMessage
 	End Sub
 	''' <summary>
 	''' Empties the left panel when the control clears menu help, so no stale text stays behind.
 	''' </summary>
-	Private Sub VLMenuPlus1_ClearMenuHelp(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub VLMenuPlus1_ClearMenuHelp(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles VLMenuPlus1.ClearMenuHelp
 		
 		Me.m_statusbar.Panels.Item(0).Text = ""
 		
@@ -799,7 +799,7 @@ Partial Friend Class frmDemoMDI
 	''' height 18 gives width 72, which leaves room for the preview and the caption; this caption
 	''' list must match the one in DrawMenuItemEx.
 	''' </summary>
-	Private Sub VLMenuPlus1_SetMenuItemSize(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_SetMenuItemSizeEvent)
+	Private Sub VLMenuPlus1_SetMenuItemSize(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_SetMenuItemSizeEvent) Handles VLMenuPlus1.SetMenuItemSize
 		
 		Select Case eventArgs.aMenuItem.Caption
 			Case "½ pt", "1 pt", "2 pts", "Diagonal (Upward)", "Diagonal (Downward)", "Cross", "Horizontal", "Vertical", "Diagonal Cross"
@@ -807,7 +807,7 @@ Partial Friend Class frmDemoMDI
 		End Select
 		
 	End Sub
-	Private Sub VLMenuPlus1_DrawMenuItemEx(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_DrawMenuItemExEvent)
+	Private Sub VLMenuPlus1_DrawMenuItemEx(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_DrawMenuItemExEvent) Handles VLMenuPlus1.DrawMenuItemEx
 		
 		' Acts only at the foreground stage, so every other stage keeps the control's default
 		' painting.
@@ -850,7 +850,7 @@ Partial Friend Class frmDemoMDI
 	''' Sets per-item font, tooltip text and picture as the control asks for the attributes of each
 	''' item.
 	''' </summary>
-	Private Sub VLMenuPlus1_SetMenuItemAttributes(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_SetMenuItemAttributesEvent)
+	Private Sub VLMenuPlus1_SetMenuItemAttributes(ByVal eventSender As System.Object, ByVal eventArgs As AxvlMenu.__VLMenuPlus_SetMenuItemAttributesEvent) Handles VLMenuPlus1.SetMenuItemAttributes
 		' Cases are compared with MenuText, so the language entries must keep the '&' markers the
 		' designer gives them, such as "&English".
 		Select Case eventArgs.aMenuItem.MenuText
