@@ -1,0 +1,153 @@
+' One test a job of the demo, each run through frmDemoMDI as Main starts it, with its menus,
+' links and windows joined to the shared menu control VLMenuPlus1.
+Public Class DemoTests
+	Private ReadOnly mdi As VLMenuDemo.frmDemoMDI
+
+	Public Sub New()
+		mdi = VLMenuDemo.frmDemoMDI.DefInstance
+		mdi.Show()
+		Application.DoEvents()
+	End Sub
+
+	''' <summary>Clicks a label as the user does; Label has no PerformClick.</summary>
+	Private Shared Sub ClickOn(ByVal target As Control)
+		GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+		Application.DoEvents()
+	End Sub
+
+	''' <summary>Asks the menu for an item's size, as the menu does before it draws the item.</summary>
+	Private Shared Function Measure(ByVal item As MenuItem) As MeasureItemEventArgs
+		Using bmp As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(bmp)
+			Dim e As New MeasureItemEventArgs(g, item.Index)
+			GetType(MenuItem).GetMethod("OnMeasureItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, New Object() {e})
+			Return e
+		End Using
+	End Function
+
+	<Fact>
+	Public Sub StartShowsOffice2003SampleAndVersion()
+		Assert.Same(mdi, VLMenuDemo.frm2003.DefInstance.MdiParent)
+		Assert.True(VLMenuDemo.frm2003.DefInstance.Visible)
+		Assert.Equal("Version" & mdi.VLMenuPlus1.Version, mdi.m_statusbar.Panels(1).Text)
+		Assert.True(mdi.mnuFile.OwnerDraw)
+	End Sub
+
+	<Theory>
+	<InlineData(1, vlMenu.vlMenuIconSet.vlOfficeXP)>
+	<InlineData(2, vlMenu.vlMenuIconSet.vlIconSetXP)>
+	<InlineData(3, vlMenu.vlMenuIconSet.vlIconSetSkyline)>
+	<InlineData(4, vlMenu.vlMenuIconSet.vlSunRise)>
+	<InlineData(5, vlMenu.vlMenuIconSet.vlSnowFlakes)>
+	<InlineData(0, vlMenu.vlMenuIconSet.vlIconSetOffice12)>
+	Public Sub StyleLinkOpensItsSampleAndRestylesTheMenu(ByVal index As Integer, ByVal iconSet As vlMenu.vlMenuIconSet)
+		ClickOn(mdi.Controls.Find("_lblAction_" & index, True)(0))
+		Assert.Equal(iconSet, mdi.VLMenuPlus1.MenuIconSet)
+		Assert.NotNull(mdi.ActiveMdiChild)
+	End Sub
+
+	<Fact>
+	Public Sub SkylineLinkCanBeClicked()
+		Dim link As Control = mdi.Controls.Find("_lblAction_3", True)(0)
+		Assert.Same(mdi.demoOptions, link.Parent)
+		Assert.True(link.Enabled)
+	End Sub
+
+	<Fact>
+	Public Sub CustomizedWindowWritesHighlightAndColours()
+		ClickOn(mdi.Controls.Find("_lblAction_6", True)(0))
+		Dim custom As VLMenuDemo.frmCustomized = VLMenuDemo.frmCustomized.DefInstance
+		custom.optHtStyle(2).Checked = True
+		custom.txtColors(5).Text = "&HFF"
+		Assert.Equal(vlMenu.vlHighlight.vlHighlightStyleXP, mdi.VLMenuPlus1.HighlightStyle)
+		Assert.Equal(Color.Red.ToArgb(), mdi.VLMenuPlus1.MenuHighlight.ToArgb())
+		custom.Close()
+	End Sub
+
+	<Fact>
+	Public Sub EnabledMenuTurnsStylingOffAndOn()
+		mdi.mnuEnabled.PerformClick()
+		Assert.False(mdi.VLMenuPlus1.CtlEnabled)
+		Assert.False(mdi.mnuFile.OwnerDraw)
+		mdi.mnuEnabled.PerformClick()
+		Assert.True(mdi.VLMenuPlus1.CtlEnabled)
+		Assert.True(mdi.mnuFile.OwnerDraw)
+	End Sub
+
+	<Fact>
+	Public Sub RightToLeftMenuFlipsTheControl()
+		Dim before As Boolean = mdi.VLMenuPlus1.CtlRightToLeft
+		mdi.mnuRightToLeft.PerformClick()
+		Assert.Equal(Not before, mdi.VLMenuPlus1.CtlRightToLeft)
+		mdi.mnuRightToLeft.PerformClick()
+	End Sub
+
+	<Fact>
+	Public Sub LanguageMenuAndOptionsTranslateTheCaptions()
+		mdi.mnuLangFrench.PerformClick()
+		Assert.Equal(vlMenu.vlLanguage.vlFrench, mdi.VLMenuPlus1.Language)
+		Assert.True(mdi.mnuLangFrench.Checked)
+		mdi.optGerman.Checked = True
+		Assert.Equal(vlMenu.vlLanguage.vlGerman, mdi.VLMenuPlus1.Language)
+		mdi.mnuLangEnglish.PerformClick()
+		Assert.Equal("&File", mdi.mnuFile.Text)
+	End Sub
+
+	<Fact>
+	Public Sub FontMenuSetsFontAndMovesTheCheck()
+		mdi._mnuFont_2.PerformClick()
+		Assert.True(mdi._mnuFont_2.Checked)
+		Assert.False(mdi._mnuFont_0.Checked)
+		Assert.Equal(CSng(Convert.ToInt32(Control.DefaultFont.Size)), mdi.VLMenuPlus1.GetMenuCaptionFont().SizeInPoints, 1)
+	End Sub
+
+	<Fact>
+	Public Sub SelectedItemShowsHelpAndClosingClearsIt()
+		mdi.mnuEnabled.PerformSelect()
+		Assert.Equal("Enable/Disable menu enhancement effects", mdi.m_statusbar.Panels(0).Text)
+		mdi.mnuRightToLeft.PerformSelect()
+		Assert.Equal("Switch between 'Right to Left' and normal menus", mdi.m_statusbar.Panels(0).Text)
+		GetType(Form).GetMethod("OnMenuComplete", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(mdi, New Object() {EventArgs.Empty})
+		Assert.Equal("", mdi.m_statusbar.Panels(0).Text)
+	End Sub
+
+	<Fact>
+	Public Sub LinesItemIsWidenedAndDrawsItsPreview()
+		Dim onePt As MenuItem = mdi.mnuLines.MenuItems.Cast(Of MenuItem)().First(Function(m) m.Text = "1 pt")
+		Dim size As MeasureItemEventArgs = Measure(onePt)
+		Assert.Equal(size.ItemHeight * 4, size.ItemWidth)
+		Using bmp As New Bitmap(size.ItemWidth, size.ItemHeight), g As Graphics = Graphics.FromImage(bmp)
+			g.Clear(Color.White)
+			Dim e As New DrawItemEventArgs(g, Control.DefaultFont, New Rectangle(0, 0, size.ItemWidth, size.ItemHeight), onePt.Index, DrawItemState.None)
+			GetType(MenuItem).GetMethod("OnDrawItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(onePt, New Object() {e})
+			Dim mid As Color = bmp.GetPixel(2 * size.ItemHeight, size.ItemHeight \ 2)
+			Assert.Equal(mdi.VLMenuPlus1.TextColor.ToArgb(), mid.ToArgb())
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub FontItemsGetTheirOwnTypefaceAndTooltip()
+		Measure(mdi._mnuFont_3)
+		Dim data As vlMenu.CMenuItem = mdi.VLMenuPlus1.MenuDataCollection.First(Function(m) m.MenuText = mdi._mnuFont_3.Text)
+		Assert.Equal(data.Caption, data.CaptionFont.Name)
+		Assert.Equal("Set menu font to '" & data.Caption & "'", data.TooltTipText)
+	End Sub
+
+	<Fact>
+	Public Sub TooltipDialogWritesItsSettingsOnOk()
+		Dim dialog As VLMenuDemo.dlgTooltip = VLMenuDemo.dlgTooltip.DefInstance
+		dialog.Show()
+		Application.DoEvents()
+		dialog.txtAutopopup.Text = "1234"
+		dialog.optBalloon.Checked = True
+		dialog.OKButton.PerformClick()
+		Assert.Equal(CShort(1234), mdi.VLMenuPlus1.TooltipAutopopDelay)
+		Assert.Equal(vlMenu.vlTooltipStyle.vlStyleBalloon, mdi.VLMenuPlus1.TootipStyle)
+	End Sub
+
+	<Fact>
+	Public Sub ExitClosesTheWindow()
+		Dim other As New VLMenuDemo.frmDemoMDI()
+		other.mnuFileExit.PerformClick()
+		Assert.True(other.IsDisposed OrElse Not other.Visible)
+	End Sub
+End Class
