@@ -60,6 +60,9 @@ Public Class DemoTests
 		custom.txtColors(5).Text = "&HFF"
 		Assert.Equal(vlMenu.vlHighlight.vlHighlightStyleXP, mdi.VLMenuPlus1.HighlightStyle)
 		Assert.Equal(Color.Red.ToArgb(), mdi.VLMenuPlus1.MenuHighlight.ToArgb())
+		' Text that is not a colour raises no error; the empty colour is passed on.
+		Assert.Null(Record.Exception(Sub() custom.txtColors(5).Text = "not a colour"))
+		Assert.Equal(Color.Black.ToArgb(), mdi.VLMenuPlus1.MenuHighlight.ToArgb())
 		custom.Close()
 	End Sub
 
@@ -110,31 +113,55 @@ Public Class DemoTests
 		Assert.Equal("", mdi.m_statusbar.Panels(0).Text)
 	End Sub
 
-	<Fact>
-	Public Sub LinesItemIsWidenedAndDrawsItsPreview()
-		Dim onePt As MenuItem = mdi.mnuLines.MenuItems.Cast(Of MenuItem)().First(Function(m) m.Text = "1 pt")
-		Dim size As MeasureItemEventArgs = Measure(onePt)
-		Assert.Equal(size.ItemHeight * 4, size.ItemWidth)
-		Using bmp As New Bitmap(size.ItemWidth, size.ItemHeight), g As Graphics = Graphics.FromImage(bmp)
+	<Theory>
+	<InlineData("1 pt")>
+	<InlineData("Cross")>
+	Public Sub LinesAndHatchingItemsAreWidenedAndDrawTheirPreview(ByVal caption As String)
+		Dim item As MenuItem = mdi.mnuLines.MenuItems.Cast(Of MenuItem)().Concat(mdi.mnuHatching.MenuItems.Cast(Of MenuItem)()).First(Function(m) m.Text = caption)
+		Dim size As MeasureItemEventArgs = Measure(item)
+		Dim h As Integer = size.ItemHeight
+		Assert.Equal(h * 4, size.ItemWidth)
+		Using bmp As New Bitmap(size.ItemWidth, h), g As Graphics = Graphics.FromImage(bmp)
 			g.Clear(Color.White)
-			Dim e As New DrawItemEventArgs(g, Control.DefaultFont, New Rectangle(0, 0, size.ItemWidth, size.ItemHeight), onePt.Index, DrawItemState.None)
-			GetType(MenuItem).GetMethod("OnDrawItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(onePt, New Object() {e})
-			Dim mid As Color = bmp.GetPixel(2 * size.ItemHeight, size.ItemHeight \ 2)
-			Assert.Equal(mdi.VLMenuPlus1.TextColor.ToArgb(), mid.ToArgb())
+			Dim e As New DrawItemEventArgs(g, Control.DefaultFont, New Rectangle(0, 0, size.ItemWidth, h), item.Index, DrawItemState.None)
+			GetType(MenuItem).GetMethod("OnDrawItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, New Object() {e})
+			' Inside the preview box, clear of its outline: the line or the hatch strokes.
+			Dim strokes As Integer = 0
+			For x As Integer = h + 6 To 3 * h - 4
+				For y As Integer = h \ 6 + 2 To h - h \ 6 - 2
+					If bmp.GetPixel(x, y).ToArgb() = mdi.VLMenuPlus1.TextColor.ToArgb() Then strokes += 1
+				Next
+			Next
+			Assert.True(strokes > 0)
 		End Using
 	End Sub
 
 	<Fact>
-	Public Sub FontItemsGetTheirOwnTypefaceAndTooltip()
+	Public Sub ItemAttributesGiveFontItemsTheirTypefaceAndHelpItsPicture()
 		Measure(mdi._mnuFont_3)
 		Dim data As vlMenu.CMenuItem = mdi.VLMenuPlus1.MenuDataCollection.First(Function(m) m.MenuText = mdi._mnuFont_3.Text)
 		Assert.Equal(data.Caption, data.CaptionFont.Name)
 		Assert.Equal("Set menu font to '" & data.Caption & "'", data.TooltTipText)
+		Dim iconSet As vlMenu.vlMenuIconSet = mdi.VLMenuPlus1.MenuIconSet
+		mdi.VLMenuPlus1.MenuIconSet = vlMenu.vlMenuIconSet.vlOffice1
+		Measure(mdi.mnuVLMHelp)
+		mdi.VLMenuPlus1.MenuIconSet = iconSet
+		Dim help As vlMenu.CMenuItem = mdi.VLMenuPlus1.MenuDataCollection.First(Function(m) m.MenuText = mdi.mnuVLMHelp.Text)
+		Assert.NotNull(help.Picture)
+		Assert.Equal(CUInt(ColorTranslator.ToOle(Color.Yellow)), help.PictureBackColor)
 	End Sub
 
 	<Fact>
-	Public Sub TooltipDialogWritesItsSettingsOnOk()
+	Public Sub TooltipDialogWritesItsSettingsOnOkOnly()
 		Dim dialog As VLMenuDemo.dlgTooltip = VLMenuDemo.dlgTooltip.DefInstance
+		dialog.Show()
+		Application.DoEvents()
+		dialog.txtAutopopup.Text = "4321"
+		dialog.optBalloon.Checked = True
+		dialog.CancelButton_Renamed.PerformClick()
+		Assert.NotEqual(CShort(4321), mdi.VLMenuPlus1.TooltipAutopopDelay)
+		Assert.NotEqual(vlMenu.vlTooltipStyle.vlStyleBalloon, mdi.VLMenuPlus1.TootipStyle)
+		dialog = VLMenuDemo.dlgTooltip.DefInstance
 		dialog.Show()
 		Application.DoEvents()
 		dialog.txtAutopopup.Text = "1234"
@@ -142,6 +169,33 @@ Public Class DemoTests
 		dialog.OKButton.PerformClick()
 		Assert.Equal(CShort(1234), mdi.VLMenuPlus1.TooltipAutopopDelay)
 		Assert.Equal(vlMenu.vlTooltipStyle.vlStyleBalloon, mdi.VLMenuPlus1.TootipStyle)
+	End Sub
+
+	<Fact>
+	Public Sub HelpItemOpensTheHelpFile()
+		Dim shown As String = Nothing
+		Using closer As New Timer()
+			closer.Interval = 100
+			AddHandler closer.Tick, Sub()
+										For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+											If f.Text = "Help" Then shown = f.Text : f.Close()
+										Next
+									End Sub
+			closer.Start()
+			mdi.mnuVLMHelp.PerformClick()
+		End Using
+		Assert.Equal("Help", shown)
+	End Sub
+
+	' Mono has no shell handler for web addresses, so Process.Start raises Win32Exception: a
+	' label that reaches it is joined to its handler.
+	<Theory>
+	<InlineData("lblPurchase")>
+	<InlineData("lblSite")>
+	Public Sub LinkLabelsHandTheirAddressToTheShell(ByVal name As String)
+		Dim thrown As Exception = Record.Exception(Sub() ClickOn(mdi.Controls.Find(name, True)(0)))
+		Assert.IsType(Of ComponentModel.Win32Exception)(thrown.InnerException)
+		Assert.Contains("Process.Start", thrown.InnerException.StackTrace)
 	End Sub
 
 	<Fact>
