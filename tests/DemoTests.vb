@@ -126,10 +126,11 @@ Public Class DemoTests
 			Dim e As New DrawItemEventArgs(g, Control.DefaultFont, New Rectangle(0, 0, size.ItemWidth, h), item.Index, DrawItemState.None)
 			GetType(MenuItem).GetMethod("OnDrawItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, New Object() {e})
 			' Inside the preview box, clear of its outline: the line or the hatch strokes.
+			Dim ink As Integer = mdi.VLMenuPlus1.TextColor.ToArgb()
 			Dim strokes As Integer = 0
 			For x As Integer = h + 6 To 3 * h - 4
 				For y As Integer = h \ 6 + 2 To h - h \ 6 - 2
-					If bmp.GetPixel(x, y).ToArgb() = mdi.VLMenuPlus1.TextColor.ToArgb() Then strokes += 1
+					If bmp.GetPixel(x, y).ToArgb() = ink Then strokes += 1
 				Next
 			Next
 			Assert.True(strokes > 0)
@@ -173,18 +174,18 @@ Public Class DemoTests
 
 	<Fact>
 	Public Sub HelpItemOpensTheHelpFile()
-		Dim shown As String = Nothing
+		Dim shown As Boolean = False
 		Using closer As New Timer()
 			closer.Interval = 100
 			AddHandler closer.Tick, Sub()
 										For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-											If f.Text = "Help" Then shown = f.Text : f.Close()
+											If f.Text = "Help" Then shown = True : f.Close()
 										Next
 									End Sub
 			closer.Start()
 			mdi.mnuVLMHelp.PerformClick()
 		End Using
-		Assert.Equal("Help", shown)
+		Assert.True(shown)
 	End Sub
 
 	' Mono has no shell handler for web addresses, so Process.Start raises Win32Exception: a
