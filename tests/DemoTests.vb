@@ -114,7 +114,7 @@ Public Class DemoTests
 	End Sub
 
 	<Theory>
-	<InlineData("1 pt")>
+	<InlineData("½ pt")>
 	<InlineData("Cross")>
 	Public Sub LinesAndHatchingItemsAreWidenedAndDrawTheirPreview(ByVal caption As String)
 		Dim item As MenuItem = mdi.mnuLines.MenuItems.Cast(Of MenuItem)().Concat(mdi.mnuHatching.MenuItems.Cast(Of MenuItem)()).First(Function(m) m.Text = caption)

@@ -647,7 +647,7 @@ Partial Friend Class frmDemoMDI
 		'mnuHalfPt
 		'
 		Me.mnuHalfPt.Index = 1
-		Me.mnuHalfPt.Text = "Pt"
+		Me.mnuHalfPt.Text = "½ pt"
 		'
 		'mnuTwoPt
 		'
