@@ -6,6 +6,7 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Drawing.Drawing2D;
+using System.Reflection;
 using System.Runtime.InteropServices;
 using System.Windows.Forms;
 
@@ -308,7 +309,12 @@ namespace vlMenu
         private void Style(Form form, bool ownerDraw)
         {
             if (form.IsDisposed) return;
-            foreach (Menu menu in new Menu[] { form.Menu, form.MergedMenu, form.ContextMenu })
+            // Like the control, styles every popup menu the window holds, also those no ContextMenu property names.
+            List<Menu> menus = new List<Menu> { form.Menu, form.MergedMenu, form.ContextMenu };
+            for (Type type = form.GetType(); type != typeof(Form); type = type.BaseType)
+                foreach (FieldInfo field in type.GetFields(BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.DeclaredOnly))
+                    if (typeof(ContextMenu).IsAssignableFrom(field.FieldType)) menus.Add((Menu)field.GetValue(form));
+            foreach (Menu menu in menus)
             {
                 if (menu == null) continue;
                 MainMenu main = menu as MainMenu;

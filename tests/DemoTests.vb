@@ -113,6 +113,27 @@ Public Class DemoTests
 		Assert.Equal("", mdi.m_statusbar.Panels(0).Text)
 	End Sub
 
+	<Fact>
+	Public Sub RightPressOnSampleTextShowsTheStyledTrackMenu()
+		Dim shownOver As Control = Nothing
+		Dim onPopup As EventHandler = Sub() shownOver = mdi.mnuTrackMenu.SourceControl
+		AddHandler mdi.mnuTrackMenu.Popup, onPopup
+		Dim label As Control = VLMenuDemo.frm2003.DefInstance.lblMessage
+		' Show runs until the menu closes, and no Timer ticks in Mono's menu loop: a thread has
+		' Escape handed to the menu.
+		Dim processCmdKey As Reflection.MethodInfo = GetType(Menu).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(Message).MakeByRefType(), GetType(Keys)}, Nothing)
+		Dim closer As New Threading.Thread(Sub()
+											   Threading.Thread.Sleep(300)
+											   mdi.BeginInvoke(Sub() processCmdKey.Invoke(mdi.mnuTrackMenu, New Object() {New Message(), Keys.Escape}))
+										   End Sub)
+		closer.Start()
+		GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(label, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+		closer.Join()
+		RemoveHandler mdi.mnuTrackMenu.Popup, onPopup
+		Assert.Same(label, shownOver)
+		Assert.True(mdi.mnuTrackMenu.MenuItems.Cast(Of MenuItem)().All(Function(m) m.OwnerDraw))
+	End Sub
+
 	<Theory>
 	<InlineData("½ pt")>
 	<InlineData("Cross")>

@@ -128,6 +128,7 @@ Partial Friend Class frmCustomized
 	End Sub
 
 	Private Sub frmCustomized_MouseDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then frmDemoMDI.DefInstance.mnuTrackMenu.Show(Me, New System.Drawing.Point(eventArgs.X, eventArgs.Y))
 	End Sub
 
 	Private Sub optHtStyle_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles optHtStyle.CheckedChanged
