@@ -132,7 +132,7 @@ namespace vlMenu
 
         public VLMenuPlusClass()
         {
-            Font font = SystemFonts.MenuFont;
+            Font font = Control.DefaultFont;
             captionFont = new stdole.StdFontClass { Name = font.Name, Size = (decimal)font.SizeInPoints };
             shortcutFont = new stdole.StdFontClass { Name = font.Name, Size = (decimal)font.SizeInPoints };
             Color[] system = { SystemColors.Control, SystemColors.Menu, SystemColors.Control, SystemColors.MenuText,
