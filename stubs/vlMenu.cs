@@ -8,6 +8,7 @@ using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Reflection;
 using System.Runtime.InteropServices;
+using System.Text;
 using System.Windows.Forms;
 
 namespace vlMenu
@@ -416,6 +417,13 @@ namespace vlMenu
             catch (ArgumentException) { return (Font)SystemFonts.MenuFont.Clone(); }
         }
 
+        /// <summary>The text as drawn: under vlRussian the caption's characters are code page 1251 bytes.</summary>
+        private string Shown(string text)
+        {
+            if (Language != vlLanguage.vlRussian) return text;
+            return Encoding.GetEncoding(1251).GetString(Encoding.GetEncoding(28591).GetBytes(text));
+        }
+
         private static bool IsTop(MenuItem item) { return item.Parent is MainMenu; }
 
         private void Measure(MenuItem item, MeasureItemEventArgs e)
@@ -428,7 +436,7 @@ namespace vlMenu
                 using (Font font = MakeFont(data.CaptionFont))
                 using (Font shortcut = MakeFont(shortcutFont))
                 {
-                    Size text = TextRenderer.MeasureText(e.Graphics, data.Caption, font);
+                    Size text = TextRenderer.MeasureText(e.Graphics, Shown(data.Caption), font);
                     height = Math.Max(text.Height + 6, IconSize() + 4);
                     width = IsTop(item) ? text.Width + 12
                         : height + text.Width + 30 + (item.ShowShortcut && item.Shortcut != Shortcut.None
@@ -591,7 +599,7 @@ namespace vlMenu
             if (rightToLeft) flags |= TextFormatFlags.Right | TextFormatFlags.RightToLeft;
             Rectangle textRect = top ? r : rightToLeft ? Rectangle.FromLTRB(r.X + 8, r.Y, column.X - 6, r.Bottom) : Rectangle.FromLTRB(column.Right + 6, r.Y, r.Right - 8, r.Bottom);
             if (top) flags |= TextFormatFlags.HorizontalCenter;
-            TextRenderer.DrawText(g, data.MenuText, font, textRect, text, flags);
+            TextRenderer.DrawText(g, Shown(data.MenuText), font, textRect, text, flags);
             if (!top && item.ShowShortcut && item.Shortcut != Shortcut.None)
                 using (Font shortcut = MakeFont(shortcutFont))
                     TextRenderer.DrawText(g, ShortcutText(item), shortcut, textRect, text,
