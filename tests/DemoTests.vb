@@ -186,10 +186,13 @@ Public Class DemoTests
 		dialog = VLMenuDemo.dlgTooltip.DefInstance
 		dialog.Show()
 		Application.DoEvents()
+		Dim initialDelay As Short = mdi.VLMenuPlus1.TooltipInitialDelay
 		dialog.txtAutopopup.Text = "1234"
+		dialog.txtInitial.Text = ""
 		dialog.optBalloon.Checked = True
 		dialog.OKButton.PerformClick()
 		Assert.Equal(CShort(1234), mdi.VLMenuPlus1.TooltipAutopopDelay)
+		Assert.Equal(initialDelay, mdi.VLMenuPlus1.TooltipInitialDelay)
 		Assert.Equal(vlMenu.vlTooltipStyle.vlStyleBalloon, mdi.VLMenuPlus1.TootipStyle)
 	End Sub
 

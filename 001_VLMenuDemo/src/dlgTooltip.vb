@@ -84,10 +84,12 @@ Friend Class dlgTooltip
 			End If
 			
 			' The text is converted to the delay properties implicitly, which Option Strict Off
-			' permits.
+			' permits; a box whose text is empty or not a number keeps its delay as it was.
+			On Error Resume Next
 			.TooltipAutopopDelay = txtAutopopup.Text
 			.TooltipInitialDelay = txtInitial.Text
 			.TooltipReshowDelay = txtReshow.Text
+			On Error GoTo 0
 			.TootipBackground = txtColors(0).BackColor
 			.TootipTextColor = txtColors(1).BackColor
 		End With
