@@ -60,9 +60,9 @@ Public Class DemoTests
 		custom.txtColors(5).Text = "&HFF"
 		Assert.Equal(vlMenu.vlHighlight.vlHighlightStyleXP, mdi.VLMenuPlus1.HighlightStyle)
 		Assert.Equal(Color.Red.ToArgb(), mdi.VLMenuPlus1.MenuHighlight.ToArgb())
-		' Text that is not a colour raises no error; the empty colour is passed on.
+		' Text that is not a colour raises no error; the menu keeps the last colour.
 		Assert.Null(Record.Exception(Sub() custom.txtColors(5).Text = "not a colour"))
-		Assert.Equal(Color.Black.ToArgb(), mdi.VLMenuPlus1.MenuHighlight.ToArgb())
+		Assert.Equal(Color.Red.ToArgb(), mdi.VLMenuPlus1.MenuHighlight.ToArgb())
 		custom.Close()
 	End Sub
 

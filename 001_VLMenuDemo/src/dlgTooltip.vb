@@ -99,12 +99,13 @@ Friend Class dlgTooltip
 	
 	Private Sub txtColors_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtColors.TextChanged
         Dim Index As Short = txtColors.GetIndex(eventSender)
-		' Text that will not parse does not raise; execution continues with the next statement.
+		' Text that will not parse does not raise; the box and the menu keep their colour.
 		On Error Resume Next
 		Dim trClr As Color
         ' CInt accepts the "&H" prefix, so "&HFF" gives 255, which FromOle maps to red because OLE
         ' colours keep red in the low byte.
         trClr = ColorTranslator.FromOle(CInt(VB.Trim(txtColors(Index).Text)))
+        If Err.Number <> 0 Then Exit Sub
         txtColors(Index).BackColor = trClr
         ' Black text when the OLE value exceeds about two thirds of &HFFFFFF; e.g. white gives 0 -
         ' under 5592405 - so black. Blue, in the high byte, weighs most.

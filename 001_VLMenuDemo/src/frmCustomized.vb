@@ -222,10 +222,11 @@ Partial Friend Class frmCustomized
 		Dim aColorRef As System.Drawing.Color
 		Dim Index As Short = txtColors.GetIndex(eventSender)
 
-        ' An unparsable entry raises nothing; later lines still run with whatever aColorRef holds.
+        ' An unparsable entry raises nothing; the box and the menu property keep their colour.
         On Error Resume Next
         ' Late-bound conversion accepts VB hex such as "&HFF", which as OLE (BGR) is pure red.
         aColorRef = System.Drawing.ColorTranslator.FromOle(VB.Trim(txtColors(Index).Text))
+        If Err.Number <> 0 Then Exit Sub
         txtColors(Index).BackColor = aColorRef
 
         ' 5592405 is &H555555, a third of &HFFFFFF. Colours above &HAAAAAA get black text. White
