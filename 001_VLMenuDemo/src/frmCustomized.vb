@@ -115,7 +115,7 @@ Partial Friend Class frmCustomized
 					Option3(2).Checked = True
 				Case vlMenu.vlMenuIconSet.vismoMenu24
 					Option3(3).Checked = True
-				Case vlMenu.vlMenuIconSet.Icon32bit
+				Case vlMenu.vlMenuIconSet.vismoMenu32
 					Option3(4).Checked = True
 				Case vlMenu.vlMenuIconSet.vlNone
 					Option3(0).Checked = True
@@ -153,8 +153,8 @@ Partial Friend Class frmCustomized
 		Dim Index As Short = Option3.GetIndex(eventSender)
 		If eventSender.Checked Then
 			With frmDemoMDI.DefInstance.VLMenuPlus1
-                ' Indices 1–3 map to the matching 16/20/24 sets; index 4 gives the menu Icon32bit
-                ' but records vismoMenu32; index 0 passes straight through and records 0.
+                ' Indices 1–4 map to the matching 16/20/24/32 sets; index 0 passes straight through
+                ' and records 0.
                 Select Case Index
                     Case 1
                         .MenuIconSet = vlMenu.vlMenuIconSet.vismoMenu16
@@ -166,7 +166,7 @@ Partial Friend Class frmCustomized
                         .MenuIconSet = vlMenu.vlMenuIconSet.vismoMenu24
                         m_eIconSet = vlMenu.vlMenuIconSet.vismoMenu24
                     Case 4
-                        .MenuIconSet = vlMenu.vlMenuIconSet.Icon32bit
+                        .MenuIconSet = vlMenu.vlMenuIconSet.vismoMenu32
                         m_eIconSet = vlMenu.vlMenuIconSet.vismoMenu32
                     Case Else
                         .MenuIconSet = CType(Index, vlMenu.vlMenuIconSet)

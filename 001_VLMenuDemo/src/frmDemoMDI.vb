@@ -861,11 +861,11 @@ Partial Friend Class frmDemoMDI
 				eventArgs.aMenuItem.TooltTipText = "Set menu font to '" & eventArgs.aMenuItem.Caption & "'"
 			Case "&English", "&French", "&German", "&Spanish", "&Italian", "&Russian"
 				eventArgs.aMenuItem.TooltTipText = "Set menu language to '" & eventArgs.aMenuItem.Caption & "'"
-			Case "Tooltip &Properties ..."
+			Case "Tooltip &Properties..."
 				eventArgs.aMenuItem.TooltTipText = "Set properties of menu tips"
 			' Only captions listed here get the help picture, so a help caption changed in a
 			' language routine must also be added here for the item to keep its picture.
-			Case "&VLMenuPlus Help", "Ñïðàâêà VLÌåíþ", "VLMenuPlus Hilfe"
+			Case "&VLMenuPlus Help", "Ñïðàâêà VLÌåíþ", "VLMenuPlus Hilfe", "VLMenuPlus Aide", "VLMenuPlus Aiuto", "VLMenuPlus Ayuda"
 				eventArgs.aMenuItem.Picture = ImageConverter.ImageToIPicture(VLMenuPlus1.GetDefaultPicture("Help"))
 				' The picture back color depends on the current icon set; any other icon set
 				' leaves PictureBackColor as it was.
