@@ -107,7 +107,7 @@ namespace AxvlMenu {
                 }
                 // GetPictureFromIPicture turns the component's COM picture into a System.Drawing
                 // Image, and this conversion runs on every read.
-                return ((System.Drawing.Image)(GetPictureFromIPicture(this.ocx.BackgroundPicture)));
+                return GetPictureFromIPicture(this.ocx.BackgroundPicture);
             }
             set {
                 if ((this.ocx == null)) {
@@ -136,9 +136,9 @@ namespace AxvlMenu {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BitmapBackground", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
                 // GetOleColorFromColor packs the bytes the other way, so Color.Red (255, 0, 0)
-                // becomes 0x000000FF before the cast to uint. Alpha is not carried, so a
-                // half-transparent colour reads back opaque.
-                this.ocx.BitmapBackground = ((uint)(GetOleColorFromColor(value)));
+                // becomes 0x000000FF. Alpha is not carried, so a half-transparent colour reads
+                // back opaque.
+                this.ocx.BitmapBackground = GetOleColorFromColor(value);
             }
         }
         
@@ -150,7 +150,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckMark", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return ((System.Drawing.Image)(GetPictureFromIPicture(this.ocx.CheckMark)));
+                return GetPictureFromIPicture(this.ocx.CheckMark);
             }
             set {
                 if ((this.ocx == null)) {
@@ -174,7 +174,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DisabledTextColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.DisabledTextColor = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.DisabledTextColor = GetOleColorFromColor(value);
             }
         }
         
@@ -226,7 +226,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("HighlightedTextColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.HighlightedTextColor = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.HighlightedTextColor = GetOleColorFromColor(value);
             }
         }
         
@@ -317,7 +317,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MenuBackground", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.MenuBackground = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.MenuBackground = GetOleColorFromColor(value);
             }
         }
         
@@ -335,7 +335,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MenuBarBackground", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.MenuBarBackground = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.MenuBarBackground = GetOleColorFromColor(value);
             }
         }
         
@@ -370,7 +370,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MenuHighlight", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.MenuHighlight = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.MenuHighlight = GetOleColorFromColor(value);
             }
         }
         
@@ -388,7 +388,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MenuHighlightBorder", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.MenuHighlightBorder = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.MenuHighlightBorder = GetOleColorFromColor(value);
             }
         }
         
@@ -474,7 +474,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TextColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.TextColor = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.TextColor = GetOleColorFromColor(value);
             }
         }
         
@@ -543,7 +543,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TootipBackground", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.TootipBackground = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.TootipBackground = GetOleColorFromColor(value);
             }
         }
         
@@ -578,7 +578,7 @@ namespace AxvlMenu {
                 if ((this.ocx == null)) {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TootipTextColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                this.ocx.TootipTextColor = ((uint)(GetOleColorFromColor(value)));
+                this.ocx.TootipTextColor = GetOleColorFromColor(value);
             }
         }
         
@@ -816,16 +816,14 @@ namespace AxvlMenu {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetMenuShortcutFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            Font ret_val = GetFontFromIFont(this.ocx.GetMenuShortcutFont());
-            return ret_val;
+            return GetFontFromIFont(this.ocx.GetMenuShortcutFont());
         }
         
         public virtual System.Drawing.Font GetMenuCaptionFont() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetMenuCaptionFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            Font ret_val = GetFontFromIFont(this.ocx.GetMenuCaptionFont());
-            return ret_val;
+            return GetFontFromIFont(this.ocx.GetMenuCaptionFont());
         }
         
         /// <summary>
@@ -848,24 +846,21 @@ namespace AxvlMenu {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDefaultPictureEx2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            Image ret_val = ((Image)(GetPictureFromIPicture(this.ocx.GetDefaultPictureEx2(sCaption, eLanguage, eMenuIconSet))));
-            return ret_val;
+            return GetPictureFromIPicture(this.ocx.GetDefaultPictureEx2(sCaption, eLanguage, eMenuIconSet));
         }
         
         public virtual Image GetDefaultPictureEx(string sCaption, vlMenu.vlLanguage eLanguage) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDefaultPictureEx", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            Image ret_val = ((Image)(GetPictureFromIPicture(this.ocx.GetDefaultPictureEx(sCaption, eLanguage))));
-            return ret_val;
+            return GetPictureFromIPicture(this.ocx.GetDefaultPictureEx(sCaption, eLanguage));
         }
         
         public virtual Image GetDefaultPicture(string sCaption) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDefaultPicture", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            Image ret_val = ((Image)(GetPictureFromIPicture(this.ocx.GetDefaultPicture(sCaption))));
-            return ret_val;
+            return GetPictureFromIPicture(this.ocx.GetDefaultPicture(sCaption));
         }
         
         /// <summary>
