@@ -131,7 +131,6 @@ Partial Friend Class frmDemoMDI
 		' The size comes from the default control font, rounded to whole points by
 		' Convert.ToInt32; an 8.25 pt default gives 8.
 		pstFont.Size = System.Convert.ToInt32(System.Windows.Forms.Control.DefaultFont.Size)
-		Dim i As Integer, c As Integer
 		
 		'set the menu font
 		With Me.VLMenuPlus1
@@ -924,7 +923,6 @@ Partial Friend Class frmDemoMDI
 	''' Opens the sample form for a style index, 0 to 6, through each form's shared DefInstance.
 	''' </summary>
 	Private Sub showDemoForm(ByVal index As Integer)
-		Dim i As Integer
 		' The active child is closed before the new form is shown; an index outside 0 to 6 still
 		' closes it but opens nothing.
 		If Not ActiveMdiChild Is Nothing Then
