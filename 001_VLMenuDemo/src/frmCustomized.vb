@@ -154,7 +154,7 @@ Partial Friend Class frmCustomized
 		If eventSender.Checked Then
 			With frmDemoMDI.DefInstance.VLMenuPlus1
                 ' Indices 1–4 map to the matching 16/20/24/32 sets; index 0 passes straight through
-                ' and records 0.
+                ' and records vlNone.
                 Select Case Index
                     Case 1
                         .MenuIconSet = vlMenu.vlMenuIconSet.vismoMenu16
@@ -170,7 +170,7 @@ Partial Friend Class frmCustomized
                         m_eIconSet = vlMenu.vlMenuIconSet.vismoMenu32
                     Case Else
                         .MenuIconSet = CType(Index, vlMenu.vlMenuIconSet)
-                        m_eIconSet = 0&
+                        m_eIconSet = vlMenu.vlMenuIconSet.vlNone
                 End Select
 			End With
 		End If
