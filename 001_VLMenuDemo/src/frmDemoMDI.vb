@@ -233,7 +233,7 @@ Partial Friend Class frmDemoMDI
 	''' </summary>
 	Private Sub ForceMenuRedraw(ByVal theMenu As System.Windows.Forms.MainMenu)
 		'Menu and the submenus will not redraw
-		Dim i As Long
+		Dim i As Integer
 		' Toggling twice leaves mnuHelpAbout hidden, as the designer set it, but the change of
 		' Visible is what prompts the top-level menu to be rebuilt.
 		Me.mnuHelpAbout.Visible = Not Me.mnuHelpAbout.Visible
@@ -241,9 +241,9 @@ Partial Friend Class frmDemoMDI
 		' Only top-level items that have children are passed on; items without a submenu, such as
 		' mnuCustomDraw, are not toggled.
 		For i = 0 To (theMenu.MenuItems.Count - 1)
-			With theMenu.MenuItems.Item(CInt(i))
+			With theMenu.MenuItems.Item(i)
 				If .MenuItems.Count > 0 Then
-					Call ForceSubMenuRedraw(theMenu.MenuItems.Item(CInt(i)))
+					Call ForceSubMenuRedraw(theMenu.MenuItems.Item(i))
 				End If
 			End With
 		Next 
@@ -253,13 +253,13 @@ Partial Friend Class frmDemoMDI
 	''' child that has its own submenu, such as Sort under Message and Align under Format.
 	''' </summary>
 	Private Sub ForceSubMenuRedraw(ByVal theMenu As System.Windows.Forms.MenuItem)
-		Dim i As Long
+		Dim i As Integer
 		theMenu.Visible = Not theMenu.Visible
 		theMenu.Visible = Not theMenu.Visible
 		For i = 0 To (theMenu.MenuItems.Count - 1)
-			With theMenu.MenuItems.Item(CInt(i))
+			With theMenu.MenuItems.Item(i)
 				If .MenuItems.Count > 0 Then
-					Call ForceSubMenuRedraw(theMenu.MenuItems.Item(CInt(i)))
+					Call ForceSubMenuRedraw(theMenu.MenuItems.Item(i))
 				End If
 			End With
 		Next 
