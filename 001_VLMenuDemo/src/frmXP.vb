@@ -76,7 +76,7 @@ Partial Friend Class frmXP
             .MenuBorder = vlMenu.vlBorder.vl3D
             .MenuIconSet = vlMenu.vlMenuIconSet.vlOfficeXP
             .HighlightStyle = vlMenu.vlHighlight.vlXPStyle
-            .HighlightOverBitmap = False
+            .HighlightOverBitmap = vlMenu.vlTristateOptions.vlBooleanNo
             .BackgroundPicture = Nothing
             .LockRefresh = False
         End With
